@@ -1,4 +1,4 @@
-Partial Class Casualty_CasualtyHome
+Partial Public Class Casualty_CasualtyHome
 
     '''<summary>
     '''btniP control.
