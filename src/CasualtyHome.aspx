@@ -1,5 +1,5 @@
 <%@ Page Title="" Language="VB" MasterPageFile="~/Casualty/CasualtyHome.master" AutoEventWireup="false"
-    CodeFile="CasualtyHome.aspx.vb" Inherits="Casualty_CasualtyHome" EnableEventValidation="false" %>
+    CodeBehind="CasualtyHome.aspx.vb" Inherits="Casualty_CasualtyHome" EnableEventValidation="false" %>
 
 <asp:Content ID="Content1" ContentPlaceHolderID="MasterHead" runat="Server">
     <script type="text/javascript">
@@ -57,7 +57,7 @@
             style="text-transform: uppercase;">
             EXPT</div>
     <div id="DivExternAdm" runat="server" name="DivExternAdm" style="position: absolute;height:30% !important;
-        display: none; height: auto;min-width:350px; width: auto; box-shadow: 0px 0px 2px 0px rgb(74, 74, 74) , 3px 3px 7px 0px rgba(74, 74, 74, 0.62);
+        display: none;min-width:350px; width: auto; box-shadow: 0px 0px 2px 0px rgb(74, 74, 74) , 3px 3px 7px 0px rgba(74, 74, 74, 0.62);
         background-color: White">   
     </div>
 </asp:Content>
