@@ -19,3 +19,12 @@ CREATE TABLE IF NOT EXISTS ObservationMarking (
     HospCode  varchar(20),
     UserCode  varchar(20)
 );
+
+CREATE TABLE IF NOT EXISTS HSCategoryList (
+    SlNo         serial       PRIMARY KEY,
+    Category     varchar(30)  NOT NULL,
+    LoadType     varchar(30)  NOT NULL,
+    ScreenID     varchar(20)  NOT NULL,
+    HospCode     varchar(20)  NOT NULL,
+    CategoryName varchar(100) NOT NULL
+);

@@ -1,0 +1,1 @@
+<%@ WebService Language="VB" CodeBehind="CasualtyService.asmx.vb" Class="CasualtyService" %>
