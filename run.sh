@@ -18,7 +18,7 @@ fi
 pg() { runuser -u postgres -- psql -qtAX -c "$1"; }
 [ -n "$(pg "select 1 from pg_roles where rolname = 'casualty'")" ] || pg "create role casualty login password 'casualty'"
 [ -n "$(pg "select 1 from pg_database where datname = 'casualty'")" ] || pg "create database casualty owner casualty"
-PGPASSWORD=casualty psql -q -h 127.0.0.1 -U casualty -d casualty -f "$root/src/App_Data/Casualty.sql"
+PGPASSWORD=casualty PGOPTIONS="-c client_min_messages=warning" psql -q -h 127.0.0.1 -U casualty -d casualty -f "$root/src/App_Data/Casualty.sql"
 
 # The site's code (src/bin/App.dll) and the jQuery it serves.
 (cd "$root/src" && npm install --no-audit --no-fund --silent)
