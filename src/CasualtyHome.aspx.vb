@@ -49,7 +49,7 @@ Partial Class Casualty_CasualtyHome
                     divTriageI.Visible = True
                     divTriageI.Style.Item("background-color") = drw("color")
                     divTriageI.Style.Item("font-weight") = "bold"
-                    divTriageI.InnerHtml = drw("LegendName")
+                    divTriageI.InnerText = drw("LegendName")
                     divTriageI.Attributes("title") = "Triage-" & drw("TriageName") & ""
                 ElseIf drw("TriageDefault") = "O" Then
                     divTriageO.Visible = True

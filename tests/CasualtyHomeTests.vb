@@ -17,14 +17,14 @@ Public Class CasualtyHomeTests
     <Fact>
     Public Sub PageShowsTheStoredTriageLegendsAndHidesTheOthers()
         Sql("DELETE FROM TriageMaster; INSERT INTO TriageMaster VALUES" &
-            " ('T1', 'Critical', 'I', 'RED', '#ff0000'), ('T5', 'Dying', 'E', 'BLACK', '#000000')")
+            " ('T1', 'Critical', 'I', '<b>RED</b>', '#ff0000'), ('T5', 'Dying', 'E', 'BLACK', '#000000')")
         Dim client = SignedIn("U1", "H1")
         Dim strPage = client.GetStringAsync(Url & PagePath).Result
 
         Dim strLegendI = Legend(strPage, "I")
         Assert.Contains("title=""Triage-Critical""", strLegendI)
         Assert.Contains("background-color:#ff0000;font-weight:bold;", strLegendI)
-        Assert.EndsWith(">RED", strLegendI)
+        Assert.EndsWith(">&lt;b&gt;RED&lt;/b&gt;", strLegendI)
         Dim strLegendE = Legend(strPage, "E")
         Assert.Contains("background-color:#000000;color:white;font-weight:bold;", strLegendE)
         Assert.EndsWith(">BLACK", strLegendE)
