@@ -17,8 +17,6 @@ Partial Class Casualty_CasualtyHome
     Public Shared Function CA_ObservationMarkingSave(ByVal paramData As Dictionary(Of String, String)) As String
         Dim dtdate As DateTime
         Dim objVisitBLL As New VisitBLL
-        Dim dt As New DataTable
-        Dim sb As New System.Text.StringBuilder
         Dim objGenFun As New GenFunction
         Dim strResult As String
         Try
@@ -39,7 +37,6 @@ Partial Class Casualty_CasualtyHome
 
     End Function
     Private Sub LoadTriage()
-        Dim objGenFun As New GenFunction
         Dim objCASettingsBLL As New CASettingsBLL
         Dim dtGetTriage As New DataTable
         dtGetTriage = objCASettingsBLL.LoadTriageMaster("")
