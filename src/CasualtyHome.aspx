@@ -9,7 +9,7 @@
 
             $('#txtSelectedDate').val('<%=System.DateTime.Today.ToString("dd-MM-yyyy")%>');
 
-            var UsedCode = '<%=Session("UserCode")%>';
+            var UserCode = '<%=Session("UserCode")%>';
 
             var ModuleType = '<%=HttpUtility.JavaScriptStringEncode(Request("DModule"))%>';
 
@@ -21,7 +21,7 @@
             var ScreenID = 'CAS0001';
             var Hospcode = '<%=Session("HoCode")%>';
 
-            LoadHSCATEGORYLIST(Category, HoCode, LoadType, ScreenID, UsedCode, Hospcode);
+            LoadHSCATEGORYLIST(Category, HoCode, LoadType, ScreenID, UserCode, Hospcode);
 
         });
     </script>
